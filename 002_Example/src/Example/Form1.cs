@@ -192,7 +192,7 @@ namespace Example
             labely[8] = label40;
 
             // Order must follow ENUM_UNIT_TYPE, since the index is cast to it. The handlers
-            // compare the result with eL_ROTARY to pick the label units.
+            // compare the result with eUT_ROTARY to pick the label units.
             RotaryType = new string[2];
             RotaryType[0] = "Rotary";
             RotaryType[1] = "Linear";
@@ -1247,7 +1247,7 @@ namespace Example
         {
             XRotaryTypeSelected = (API_Lib.CAPI.ENUM_UNIT_TYPE)XRotType.SelectedIndex;
             XRotType.Text = XRotType.SelectedText;
-            if (XRotaryTypeSelected == API_Lib.CAPI.ENUM_UNIT_TYPE.eL_ROTARY)
+            if (XRotaryTypeSelected == API_Lib.CAPI.ENUM_UNIT_TYPE.eUT_ROTARY)
             {
                 // The array is null until InitializeVariable builds it.
                 if (labelx != null)
@@ -1274,7 +1274,7 @@ namespace Example
         {
             YRotaryTypeSelected = (API_Lib.CAPI.ENUM_UNIT_TYPE)YRotType.SelectedIndex;
             YRotType.Text = YRotType.SelectedText;
-            if (YRotaryTypeSelected == API_Lib.CAPI.ENUM_UNIT_TYPE.eL_ROTARY)
+            if (YRotaryTypeSelected == API_Lib.CAPI.ENUM_UNIT_TYPE.eUT_ROTARY)
             {
                 if (labely != null)
                 {
