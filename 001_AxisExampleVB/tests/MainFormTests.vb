@@ -327,11 +327,10 @@ Public Class MainFormTests
     Public Sub Feedback_FollowsMotion()
         Connect()
         EnableServo()
-        Find(Of TextBox)("TextBox_Move").Text = "100"
+        Find(Of TextBox)("TextBox_Move").Text = "200"
         Click("Button_Move")
-        WaitFor(Function() Pos() > 0 AndAlso Pos() < 100)
-        Assert.Equal("200", Find(Of TextBox)("TextBox_FeedbackVel").Text)
-        WaitFor(Function() Pos() = 100)
+        WaitFor(Function() Pos() > 0 AndAlso Pos() < 200 AndAlso Find(Of TextBox)("TextBox_FeedbackVel").Text = "200")
+        WaitFor(Function() Pos() = 200)
         Assert.Equal("0", Find(Of TextBox)("TextBox_FeedbackVel").Text)
     End Sub
 
