@@ -144,7 +144,6 @@ void MPI_GetVersion(char *ver) { strcpy(ver, STUB_VERSION); }
 
 int MPI_ConnectMegaulink(int network_setting)
 {
-    uintptr_t order[MAX_AXIS_NUM];
     int n = 0;
     (void)network_setting;
     for (int i = 0; i < MAX_AXIS_NUM; i++) {
@@ -152,7 +151,7 @@ int MPI_ConnectMegaulink(int network_setting)
         for (int j = 0; j < i; j++)
             if (g_axes[j].handle != 0 && strcmp(g_axes[i].name, g_axes[j].name) == 0)
                 return ERR_DUPLICATE_AXIS_NAME;
-        order[n++] = g_axes[i].handle;
+        n++;
     }
     if (n == 0) return ERR_NO_SLAVE;
     /* Slave IDs follow creation order, which is the order of the handles. */
@@ -160,8 +159,8 @@ int MPI_ConnectMegaulink(int network_setting)
         AXIS *a = &g_axes[i];
         if (a->handle == 0) continue;
         a->slave_id = 1;
-        for (int j = 0; j < n; j++) a->slave_id += order[j] < a->handle;
-        a->t = now();
+        for (int j = 0; j < MAX_AXIS_NUM; j++)
+            a->slave_id += g_axes[j].handle != 0 && g_axes[j].handle < a->handle;
     }
     g_slave_amount = n;
     g_connected = 1;
@@ -211,7 +210,7 @@ int MPI_ServoOn(uintptr_t handle) { WITH_AXIS(handle) a->ready = 1; return 0; }
 
 int MPI_ServoOff(uintptr_t handle) { WITH_AXIS(handle) stop(a); a->ready = 0; return 0; }
 
-int MPI_ResetDrive(uintptr_t handle) { WITH_AXIS(handle) stop(a); a->ready = 0; return 0; }
+int MPI_ResetDrive(uintptr_t handle) { return MPI_ServoOff(handle); }
 
 int MPI_MoveAbsolute(uintptr_t handle, double pos, double vel, double acc, double dec)
 {
