@@ -1,7 +1,8 @@
 /*
  * Stand-in for the drive library Axis.dll and the drives on its link, which cannot be had here.
  * It simulates up to MAX_AXIS_NUM drives in memory so that both example programs run: axes, the
- * link, servo, homing, constant-speed motion in real time, software limits and I/O. It exports
+ * link, servo, homing, constant-speed motion in real time, software limits and I/O. The feedback
+ * position is reported at the resolution of a stand-in encoder, 0.001 unit. It exports
  * only the functions the two programs call. Built into libAxis.so, which Mono loads for
  * DllImport "Axis.dll" from the executable's folder.
  */
@@ -26,6 +27,7 @@
 
 #define STUB_VERSION "1.0-stub"
 #define STUB_MDP_VERSION 1.0
+#define STUB_ENCODER_RESOLUTION 0.001
 
 typedef struct {
     uintptr_t handle; /* 0 while the slot is free; otherwise rises with each creation */
@@ -191,7 +193,7 @@ int MPI_GetSlaveID(uintptr_t handle, int *id) { WITH_AXIS(handle) *id = a->slave
 
 int MPI_GetAxisName(uintptr_t handle, char *name) { WITH_AXIS(handle) strcpy(name, a->name); return 0; }
 
-int MPI_GetFeedbackPos(uintptr_t handle, double *pos) { WITH_AXIS(handle) *pos = a->pos; return 0; }
+int MPI_GetFeedbackPos(uintptr_t handle, double *pos) { WITH_AXIS(handle) *pos = round(a->pos / STUB_ENCODER_RESOLUTION) * STUB_ENCODER_RESOLUTION; return 0; }
 
 int MPI_GetFeedbackVel(uintptr_t handle, double *vel) { WITH_AXIS(handle) *vel = a->speed; return 0; }
 
