@@ -17,8 +17,8 @@ test: $(LIB)
 	dotnet build $(CS_TESTS)/Example.Tests.csproj
 	cp $(LIB) $(VB_TESTS)/bin/Debug/net48/
 	cp $(LIB) $(CS_TESTS)/bin/Debug/net48/
-	XDG_CONFIG_HOME=$$(mktemp -d) $(XUNIT) $(VB_TESTS)/bin/Debug/net48/AxisExampleVB.Tests.dll -parallel none -noshadow
-	XDG_CONFIG_HOME=$$(mktemp -d) $(XUNIT) $(CS_TESTS)/bin/Debug/net48/Example.Tests.dll -parallel none -noshadow
+	XDG_DATA_HOME=$$(mktemp -d) $(XUNIT) $(VB_TESTS)/bin/Debug/net48/AxisExampleVB.Tests.dll -parallel none -noshadow
+	XDG_DATA_HOME=$$(mktemp -d) $(XUNIT) $(CS_TESTS)/bin/Debug/net48/Example.Tests.dll -parallel none -noshadow
 
 run-vb: $(LIB)
 	dotnet build 001_AxisExampleVB/src/AxisExampleVB.vbproj

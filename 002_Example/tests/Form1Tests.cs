@@ -1,6 +1,7 @@
 using System;
 using System.Configuration;
 using System.Drawing;
+using System.IO;
 using System.Linq;
 using System.Reflection;
 using System.Threading;
@@ -11,7 +12,7 @@ using Xunit;
 namespace Example.Tests
 {
     /// <summary>
-    /// Drives Form1 as a user would, on the Axis stand-in. Each test starts from the default
+    /// Drives Form1 as a user would, on the Axis stand-in. Each test starts from no saved
     /// settings with its own form and closes it, which disconnects and destroys its axes.
     /// </summary>
     public class Form1Tests : IDisposable
@@ -23,8 +24,7 @@ namespace Example.Tests
 
         public Form1Tests()
         {
-            foreach (SettingsProperty p in Settings.Properties)
-                Settings[p.Name] = p.DefaultValue;
+            ForgetSavedSettings();
             Start();
         }
 
@@ -32,6 +32,19 @@ namespace Example.Tests
         {
             if (!form.IsDisposed) form.Close();
             Environment.SetEnvironmentVariable("AXIS_INPUTS_X", null);
+        }
+
+        /// <summary>
+        /// Deletes what earlier tests saved, as on a new user's machine, so the settings come
+        /// back at their defaults without being assigned.
+        /// </summary>
+        static void ForgetSavedSettings()
+        {
+            string store = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData);
+            if (Directory.Exists(store))
+                foreach (string dir in Directory.GetDirectories(store).SelectMany(d => Directory.GetDirectories(d, "Example.Tests_*")))
+                    Directory.Delete(dir, true);
+            Settings.Reload();
         }
 
         void Start()
@@ -332,10 +345,11 @@ namespace Example.Tests
             CAPI.MPI_GetComSuccess(ref state);
             Assert.Equal(0, state);
             Assert.Equal(CAPI.ERR_NO_SLAVE, CAPI.MPI_ConnectMegaulink(true));
-            Settings["XP1"] = "0";
             Settings.Reload();
             Start();
             Assert.Equal("7", Text("XP1Pos"));
+            Assert.Equal("0", Text("XP2Pos"));
+            Assert.Equal("X", Text("XAxisName"));
         }
     }
 }

@@ -12,6 +12,17 @@ namespace Example.Properties
             get { return defaultInstance; }
         }
 
+        /// <summary>
+        /// Mono's settings provider saves a setting that still holds its default value as empty, so
+        /// each setting is assigned its own value first.
+        /// </summary>
+        protected override void OnSettingsSaving(object sender, global::System.ComponentModel.CancelEventArgs e)
+        {
+            foreach (global::System.Configuration.SettingsProperty property in Properties)
+                this[property.Name] = this[property.Name];
+            base.OnSettingsSaving(sender, e);
+        }
+
         [global::System.Configuration.UserScopedSetting]
         [global::System.Configuration.DefaultSettingValue("X")]
         public string XAxisName
