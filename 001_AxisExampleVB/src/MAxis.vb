@@ -246,7 +246,7 @@ Module MAxis
     Public Declare Function MPI_WaitHomeOver Lib "Axis.dll" (ByVal pAxis As UIntPtr, ByVal nTimeOut As UInteger) As Integer
     Public Declare Function MPI_WaitMoveOver Lib "Axis.dll" (ByVal pAxis As UIntPtr, ByVal nTimeOut As UInteger) As Integer
 
-    Public Declare Function MPI_SetCallBackStates Lib "Axis.dll" (ByVal lFuncAdd As Long) As Integer
+    Public Declare Function MPI_SetCallBackStates Lib "Axis.dll" (ByVal lFuncAdd As IntPtr) As Integer
     Public Declare Function MPI_GetInputStatus Lib "Axis.dll" (ByVal pAxis As UIntPtr, ByVal nInputIndex As Integer, ByRef pnStatus As Boolean) As Integer
     Public Declare Function MPI_GetOutputStatus Lib "Axis.dll" (ByVal pAxis As UIntPtr, ByVal nOutputIndex As Integer, ByRef pnStatus As Boolean) As Integer
     Public Declare Function MPI_SetOutput Lib "Axis.dll" (ByVal pAxis As UIntPtr, ByVal nOutputIndex As Integer) As Integer

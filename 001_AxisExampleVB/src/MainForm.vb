@@ -9,7 +9,7 @@ Public Class MainForm
     Dim g_pRobotJ2 As System.UIntPtr = Nothing
     ''' <summary>
     ''' Unit type picked at Connect. The Move and Set handlers choose their log unit strings from
-    ''' it.
+    ''' it, and the axis radio buttons their unit labels.
     ''' </summary>
     Dim g_RLX As ENUM_UNIT_TYPE = ENUM_UNIT_TYPE.eUT_ROTARY
     Dim g_RLY As ENUM_UNIT_TYPE = ENUM_UNIT_TYPE.eUT_ROTARY
@@ -324,16 +324,15 @@ Public Class MainForm
     ''' </summary>
     Private Sub RadioButton_X_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton_X.CheckedChanged
         If RadioButton_X.Checked = True Then
-            ' These labels always show degrees for X, whatever CoBRLX held at Connect. The log
-            ' messages take their units from g_RLX instead.
-            Label_FeedbackPos_Unit.Text = UNIT_POS_DEG
-            Label_FeedbackVel_Unit.Text = UNIT_VEL_DEG
-            Label_Move_Unit.Text = UNIT_POS_DEG
-            Label_SetVel_Unit.Text = UNIT_VEL_DEG
-            Label_SetAcc_Unit.Text = UNIT_ACC_DEG
-            Label_SetDec_Unit.Text = UNIT_ACC_DEG
-            Label_SetDecKill_Unit.Text = UNIT_ACC_DEG
-            Label_SetInPosWidth_Unit.Text = UNIT_POS_DEG
+            ' The labels take their units from g_RLX, as the log messages do.
+            Label_FeedbackPos_Unit.Text = If(g_RLX = ENUM_UNIT_TYPE.eUT_LINEAR, UNIT_POS_MM, UNIT_POS_DEG)
+            Label_FeedbackVel_Unit.Text = If(g_RLX = ENUM_UNIT_TYPE.eUT_LINEAR, UNIT_VEL_MM, UNIT_VEL_DEG)
+            Label_Move_Unit.Text = If(g_RLX = ENUM_UNIT_TYPE.eUT_LINEAR, UNIT_POS_MM, UNIT_POS_DEG)
+            Label_SetVel_Unit.Text = If(g_RLX = ENUM_UNIT_TYPE.eUT_LINEAR, UNIT_VEL_MM, UNIT_VEL_DEG)
+            Label_SetAcc_Unit.Text = If(g_RLX = ENUM_UNIT_TYPE.eUT_LINEAR, UNIT_ACC_MM, UNIT_ACC_DEG)
+            Label_SetDec_Unit.Text = If(g_RLX = ENUM_UNIT_TYPE.eUT_LINEAR, UNIT_ACC_MM, UNIT_ACC_DEG)
+            Label_SetDecKill_Unit.Text = If(g_RLX = ENUM_UNIT_TYPE.eUT_LINEAR, UNIT_ACC_MM, UNIT_ACC_DEG)
+            Label_SetInPosWidth_Unit.Text = If(g_RLX = ENUM_UNIT_TYPE.eUT_LINEAR, UNIT_POS_MM, UNIT_POS_DEG)
 
             UpdateButton()
             ' Refills the parameter boxes from the newly selected axis, reusing the radio button's
@@ -346,14 +345,14 @@ Public Class MainForm
 
     Private Sub RadioButton_Y_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton_Y.CheckedChanged
         If RadioButton_Y.Checked = True Then
-            Label_FeedbackPos_Unit.Text = UNIT_POS_MM
-            Label_FeedbackVel_Unit.Text = UNIT_VEL_MM
-            Label_Move_Unit.Text = UNIT_POS_MM
-            Label_SetVel_Unit.Text = UNIT_VEL_MM
-            Label_SetAcc_Unit.Text = UNIT_ACC_MM
-            Label_SetDec_Unit.Text = UNIT_ACC_MM
-            Label_SetDecKill_Unit.Text = UNIT_ACC_MM
-            Label_SetInPosWidth_Unit.Text = UNIT_POS_MM
+            Label_FeedbackPos_Unit.Text = If(g_RLY = ENUM_UNIT_TYPE.eUT_ROTARY, UNIT_POS_DEG, UNIT_POS_MM)
+            Label_FeedbackVel_Unit.Text = If(g_RLY = ENUM_UNIT_TYPE.eUT_ROTARY, UNIT_VEL_DEG, UNIT_VEL_MM)
+            Label_Move_Unit.Text = If(g_RLY = ENUM_UNIT_TYPE.eUT_ROTARY, UNIT_POS_DEG, UNIT_POS_MM)
+            Label_SetVel_Unit.Text = If(g_RLY = ENUM_UNIT_TYPE.eUT_ROTARY, UNIT_VEL_DEG, UNIT_VEL_MM)
+            Label_SetAcc_Unit.Text = If(g_RLY = ENUM_UNIT_TYPE.eUT_ROTARY, UNIT_ACC_DEG, UNIT_ACC_MM)
+            Label_SetDec_Unit.Text = If(g_RLY = ENUM_UNIT_TYPE.eUT_ROTARY, UNIT_ACC_DEG, UNIT_ACC_MM)
+            Label_SetDecKill_Unit.Text = If(g_RLY = ENUM_UNIT_TYPE.eUT_ROTARY, UNIT_ACC_DEG, UNIT_ACC_MM)
+            Label_SetInPosWidth_Unit.Text = If(g_RLY = ENUM_UNIT_TYPE.eUT_ROTARY, UNIT_POS_DEG, UNIT_POS_MM)
 
             UpdateButton()
             Button_UpdateParameter_Click(sender, e)
@@ -412,7 +411,8 @@ Public Class MainForm
                 g_RLX = unitX
                 RadioButton_X.Enabled = True
                 ' Checking this fires RadioButton_X_CheckedChanged at once. That handler reads
-                ' parameters from the drive before MPI_ConnectMegaulink runs below.
+                ' parameters from the drive before MPI_ConnectMegaulink runs below, so they are
+                ' read again once the link is up.
                 RadioButton_X.Checked = True
             End If
         End If
@@ -459,6 +459,10 @@ Public Class MainForm
             If CBEnableY.Checked = True Then
                 MPI_InitialAxis(g_pRobotJ2, 400, 4000, 4000, 40000, 150, 2, 2000, -2000)
             End If
+
+            If RadioButton_X.Checked = True Or RadioButton_Y.Checked = True Then
+                Button_UpdateParameter_Click(sender, e)
+            End If
         Else
             MessageWin("Fail Communication!!!")
         End If
@@ -504,13 +508,18 @@ Public Class MainForm
     Private Sub Button_Enable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Enable.Click
         If RadioButton_X.Checked = True Then
             MPI_ServoOn(g_pRobotJ1)
-            ' The message is logged whatever the wait produced; its result is not read.
-            MPI_WaitServoReady(g_pRobotJ1, 1000)
-            MessageWin("Servo Ready", g_pRobotJ1)
+            If MPI_WaitServoReady(g_pRobotJ1, 1000) = ERR_NO_ERR Then
+                MessageWin("Servo Ready", g_pRobotJ1)
+            Else
+                MessageWin("Servo Not Ready!!!", g_pRobotJ1)
+            End If
         ElseIf RadioButton_Y.Checked = True Then
             MPI_ServoOn(g_pRobotJ2)
-            MPI_WaitServoReady(g_pRobotJ2, 1000)
-            MessageWin("Servo Ready", g_pRobotJ2)
+            If MPI_WaitServoReady(g_pRobotJ2, 1000) = ERR_NO_ERR Then
+                MessageWin("Servo Ready", g_pRobotJ2)
+            Else
+                MessageWin("Servo Not Ready!!!", g_pRobotJ2)
+            End If
         Else
             MessageWin(SELECT_NO_AXIS)
         End If
@@ -575,13 +584,19 @@ Public Class MainForm
         If RadioButton_X.Checked = True Then
             MPI_StartHome(g_pRobotJ1)
             MessageWin("Home process is started.", g_pRobotJ1)
-            MPI_WaitHomeOver(g_pRobotJ1, 25000)
-            MessageWin("Home process is completed.", g_pRobotJ1)
+            If MPI_WaitHomeOver(g_pRobotJ1, 25000) = ERR_NO_ERR Then
+                MessageWin("Home process is completed.", g_pRobotJ1)
+            Else
+                MessageWin("Home process is failed!!!", g_pRobotJ1)
+            End If
         ElseIf RadioButton_Y.Checked = True Then
             MPI_StartHome(g_pRobotJ2)
             MessageWin("Home process is started.", g_pRobotJ2)
-            MPI_WaitHomeOver(g_pRobotJ2, 25000)
-            MessageWin("Home process is completed.", g_pRobotJ2)
+            If MPI_WaitHomeOver(g_pRobotJ2, 25000) = ERR_NO_ERR Then
+                MessageWin("Home process is completed.", g_pRobotJ2)
+            Else
+                MessageWin("Home process is failed!!!", g_pRobotJ2)
+            End If
         Else
             MessageWin(SELECT_NO_AXIS)
         End If
@@ -713,14 +728,13 @@ Public Class MainForm
             MessageWin(SELECT_NO_AXIS)
         End If
 
-        ' ToString follows the current culture. Where that culture uses a comma decimal, the box
-        ' shows "1,5", which Val reads back as 1.
-        TextBox_SetVel.Text = Vel.ToString
-        TextBox_SetAcc.Text = Acc.ToString
-        TextBox_SetDec.Text = Dec.ToString
-        TextBox_SetDecKill.Text = DecKill.ToString
+        ' The invariant culture writes a period decimal, the only one that Val reads back.
+        TextBox_SetVel.Text = Vel.ToString(Globalization.CultureInfo.InvariantCulture)
+        TextBox_SetAcc.Text = Acc.ToString(Globalization.CultureInfo.InvariantCulture)
+        TextBox_SetDec.Text = Dec.ToString(Globalization.CultureInfo.InvariantCulture)
+        TextBox_SetDecKill.Text = DecKill.ToString(Globalization.CultureInfo.InvariantCulture)
         TextBox_SetSmoothTime.Text = SmoothTime.ToString
-        TextBox_SetInPosWidth.Text = InPosWidth.ToString
+        TextBox_SetInPosWidth.Text = InPosWidth.ToString(Globalization.CultureInfo.InvariantCulture)
     End Sub
 
     ''' <summary>

@@ -340,6 +340,7 @@ namespace Example.Tests
         {
             Connect();
             Type("XP1Pos", "7");
+            Type("YJog", "-");
             form.Close();
             int state = -1;
             CAPI.MPI_GetComSuccess(ref state);
@@ -350,6 +351,7 @@ namespace Example.Tests
             Assert.Equal("7", Text("XP1Pos"));
             Assert.Equal("0", Text("XP2Pos"));
             Assert.Equal("X", Text("XAxisName"));
+            Assert.Equal("-", Text("YJog"));
         }
     }
 }

@@ -251,12 +251,12 @@ namespace API_Lib
         [DllImport(AxisSystem, CharSet = CharSet.Auto)]
         public static extern int MPI_WaitMoveOver(UIntPtr pAxis, UInt32 nTimeOut);
         /// <summary>
-        /// The function address travels as a 64-bit integer. If it comes from
+        /// The function address travels as a pointer-sized IntPtr. If it comes from
         /// Marshal.GetFunctionPointerForDelegate, the delegate has to stay reachable for as long as
         /// the native side may call it, or the pointer is left aiming at collected code.
         /// </summary>
         [DllImport(AxisSystem, CharSet = CharSet.Auto)]
-        public static extern int MPI_SetCallBackStates(Int64 lFuncAdd);
+        public static extern int MPI_SetCallBackStates(IntPtr lFuncAdd);
         [DllImport(AxisSystem, CharSet = CharSet.Auto)]
         public static extern int MPI_GetInputStatus(UIntPtr pAxis, int nInputIndex, ref bool pblStatus);
         [DllImport(AxisSystem, CharSet = CharSet.Auto)]

@@ -241,16 +241,16 @@ namespace Example
                 YAxisNameValid = false;
             }
 
-            // These texts come from saved settings. Unlike the TextChanged handlers there is no
-            // catch here, so a non-numeric saved value throws out of the constructor.
-            dXPosition1 = Double.Parse(XP1Pos.Text);
-            dXPosition2 = Double.Parse(XP2Pos.Text);
-            dYPosition1 = Double.Parse(YP1Pos.Text);
-            dYPosition2 = Double.Parse(YP2Pos.Text);
-            dXRelative = Double.Parse(XRelative.Text);
-            dYRelative = Double.Parse(YRelative.Text);
-            dXJog = double.Parse(XJog.Text);
-            dYJog = double.Parse(YJog.Text);
+            // These texts come from saved settings, which keep whatever a box held at close, such
+            // as an empty box or a lone "-". A value that does not parse is left at 0.
+            Double.TryParse(XP1Pos.Text, out dXPosition1);
+            Double.TryParse(XP2Pos.Text, out dXPosition2);
+            Double.TryParse(YP1Pos.Text, out dYPosition1);
+            Double.TryParse(YP2Pos.Text, out dYPosition2);
+            Double.TryParse(XRelative.Text, out dXRelative);
+            Double.TryParse(YRelative.Text, out dYRelative);
+            double.TryParse(XJog.Text, out dXJog);
+            double.TryParse(YJog.Text, out dYJog);
         }
 
         /// <summary>
@@ -640,6 +640,9 @@ namespace Example
             // Reset to zero so the handles no longer refer to destroyed axes.
             g_Xaxis = (UIntPtr)0;
             g_Yaxis = (UIntPtr)0;
+            g_Monitor.Stop();
+            ComStatus.ForeColor = Color.Black;
+            ComStatus.Text = "Not connected";
             Connect.Text = "Connect";
             bConnect_flag = false;
             XAxisName.Enabled = true;
@@ -1027,9 +1030,9 @@ namespace Example
         }
 
         /// <summary>
-        /// Runs every 200 ms once a connect has been attempted. It refreshes the status, I/O and
-        /// position fields and repaints the indicators. The output checkboxes are not updated here,
-        /// so each shows the last click or the value read at connect.
+        /// Runs every 200 ms from a connect attempt until Disconnect. It refreshes the status, I/O
+        /// and position fields and repaints the indicators. The output checkboxes are not updated
+        /// here, so each shows the last click or the value read at connect.
         /// </summary>
         void TimerProcessor(Object myObject, EventArgs myEventArgs)
         {
@@ -1105,11 +1108,10 @@ namespace Example
                 // example, if X travels 100 and Y travels 40, percent is 0.4, and Y runs at 0.4 ×
                 // velocity with 0.4 × acc and dec. Scaling speed and ramp rates by the same factor
                 // keeps each ramp's duration (velocity / acceleration) the same, so both profiles
-                // take the same time. Equal distances give 1. If both distances are zero, 0.0 /
-                // 0.0 is NaN, and that NaN is what the scaled axis receives.
+                // take the same time. Equal distances give 1, and so do two zero distances.
                 if (tempX > tempY)
                     percent = (tempY / tempX);
-                else percent = (tempX / tempY);
+                else percent = tempY > 0 ? (tempX / tempY) : 1;
                 // Same comparison as above. On a tie the else branch runs: X gets the values times
                 // 1 and Y the unscaled ones.
                 if (tempX > tempY)
@@ -1132,7 +1134,7 @@ namespace Example
                 tempY = Math.Abs(dYFeedbackPos - dYPosition2);
                 if (tempX > tempY)
                     percent = (tempY / tempX);
-                else percent = (tempX / tempY);
+                else percent = tempY > 0 ? (tempX / tempY) : 1;
                 if (tempX > tempY)
                 {
 
