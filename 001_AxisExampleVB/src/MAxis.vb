@@ -279,10 +279,9 @@ Module MAxis
         Dim nRet As Integer
         Dim structString As StringBuilder = New StringBuilder(MAX_SPACE_NUM)
 
-        ' 0 equals eCS_DISCONNECT. If MPI_GetComSuccess leaves the value untouched, the name read
-        ' is skipped.
-        nConnectState = 0
-        nRet = 0
+        ' If MPI_GetComSuccess leaves the value untouched, the name read is skipped.
+        nConnectState = ENUM_CONNECT_STATE.eCS_DISCONNECT
+        nRet = ERR_NO_ERR
         MPI_GetComSuccess(nConnectState)
         If nConnectState = ENUM_CONNECT_STATE.eCS_CONNECT Then
             nRet = MPI_GetAxisName(pAxis, structString)

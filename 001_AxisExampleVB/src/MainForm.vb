@@ -188,7 +188,7 @@ Public Class MainForm
 
         MPI_GetComSuccess(ComState)
 
-        If ComState = 1 And RadioButton_X.Checked = True Then
+        If ComState = ENUM_CONNECT_STATE.eCS_CONNECT And RadioButton_X.Checked = True Then
             MPI_IsReady(g_pRobotJ1, blReady)
             MPI_IsHomed(g_pRobotJ1, blHomed)
             MPI_IsStopped(g_pRobotJ1, blStopped)
@@ -199,7 +199,7 @@ Public Class MainForm
             ' MPI_IsHwLimit below follows the same order.
             MPI_IsSwLimit(g_pRobotJ1, blSwLimSave, blSwLimRun)
             MPI_IsHwLimit(g_pRobotJ1, blHwLimSave, blHwLimRun)
-        ElseIf ComState = 1 And RadioButton_Y.Checked = True Then
+        ElseIf ComState = ENUM_CONNECT_STATE.eCS_CONNECT And RadioButton_Y.Checked = True Then
             MPI_IsReady(g_pRobotJ2, blReady)
             MPI_IsHomed(g_pRobotJ2, blHomed)
             MPI_IsStopped(g_pRobotJ2, blStopped)
@@ -238,7 +238,7 @@ Public Class MainForm
 
         MPI_GetComSuccess(ComState)
 
-        If ComState = 1 And RadioButton_X.Checked = True Then
+        If ComState = ENUM_CONNECT_STATE.eCS_CONNECT And RadioButton_X.Checked = True Then
             MPI_GetInputStatus(g_pRobotJ1, 1, blInputStatus(1))
             MPI_GetInputStatus(g_pRobotJ1, 2, blInputStatus(2))
             MPI_GetInputStatus(g_pRobotJ1, 3, blInputStatus(3))
@@ -256,7 +256,7 @@ Public Class MainForm
             MPI_GetOutputStatus(g_pRobotJ1, 3, blOutputStatus(3))
             MPI_GetOutputStatus(g_pRobotJ1, 4, blOutputStatus(4))
             MPI_GetOutputStatus(g_pRobotJ1, 5, blOutputStatus(5))
-        ElseIf ComState = 1 And RadioButton_Y.Checked = True Then
+        ElseIf ComState = ENUM_CONNECT_STATE.eCS_CONNECT And RadioButton_Y.Checked = True Then
             MPI_GetInputStatus(g_pRobotJ2, 1, blInputStatus(1))
             MPI_GetInputStatus(g_pRobotJ2, 2, blInputStatus(2))
             MPI_GetInputStatus(g_pRobotJ2, 3, blInputStatus(3))
@@ -306,10 +306,10 @@ Public Class MainForm
 
         MPI_GetComSuccess(ComState)
 
-        If ComState = 1 And RadioButton_X.Checked = True Then
+        If ComState = ENUM_CONNECT_STATE.eCS_CONNECT And RadioButton_X.Checked = True Then
             MPI_GetFeedbackPos(g_pRobotJ1, posFb)
             MPI_GetFeedbackVel(g_pRobotJ1, velFb)
-        ElseIf ComState = 1 And RadioButton_Y.Checked = True Then
+        ElseIf ComState = ENUM_CONNECT_STATE.eCS_CONNECT And RadioButton_Y.Checked = True Then
             MPI_GetFeedbackPos(g_pRobotJ2, posFb)
             MPI_GetFeedbackVel(g_pRobotJ2, velFb)
         End If
@@ -448,7 +448,7 @@ Public Class MainForm
 
 
         ' A return of 0 counts as success; any other value is reported as failure.
-        If ConnectMegaulink = 0 Then
+        If ConnectMegaulink = ERR_NO_ERR Then
             MessageWin("Success Communication...")
 
             ' This tests the checkbox rather than the handle.
