@@ -268,26 +268,26 @@ Module MAxis
     ''' This reads the version without checking the link state, unlike MPI_GetAxisName_VB.
     ''' </summary>
     Public Sub MPI_GetVersion_VB(ByRef pszVer As String)
-        Dim structString As StringBuilder = New StringBuilder(MAX_SPACE_NUM)
+        Dim sbBuffer As StringBuilder = New StringBuilder(MAX_SPACE_NUM)
 
-        MPI_GetVersion(structString)
-        pszVer = structString.ToString()
+        MPI_GetVersion(sbBuffer)
+        pszVer = sbBuffer.ToString()
     End Sub
 
     Public Function MPI_GetAxisName_VB(ByVal pAxis As UIntPtr, ByRef pszVarName As String) As Integer
         Dim nConnectState As Integer
         Dim nRet As Integer
-        Dim structString As StringBuilder = New StringBuilder(MAX_SPACE_NUM)
+        Dim sbBuffer As StringBuilder = New StringBuilder(MAX_SPACE_NUM)
 
         ' If MPI_GetComSuccess leaves the value untouched, the name read is skipped.
         nConnectState = ENUM_CONNECT_STATE.eCS_DISCONNECT
         nRet = ERR_NO_ERR
         MPI_GetComSuccess(nConnectState)
         If nConnectState = ENUM_CONNECT_STATE.eCS_CONNECT Then
-            nRet = MPI_GetAxisName(pAxis, structString)
+            nRet = MPI_GetAxisName(pAxis, sbBuffer)
             ' The buffer is copied out before nRet is checked. On an error code the caller still
             ' gets whatever text is there, which is empty if the library wrote nothing.
-            pszVarName = structString.ToString()
+            pszVarName = sbBuffer.ToString()
             If nRet = ERR_NO_ERR Then
                 Return ERR_NO_ERR
             Else

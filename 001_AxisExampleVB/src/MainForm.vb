@@ -31,8 +31,6 @@ Public Class MainForm
     ''' early ticks only clear the display.
     ''' </summary>
     Private Sub FormLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim XName As String = "X"
-        Dim YName As String = "Y"
         Dim Ver As String = Nothing
 
         ' Checked on start, so the first Connect passes True to MPI_ConnectMegaulink.
@@ -181,10 +179,10 @@ Public Class MainForm
         Dim blMoving As Boolean = False
         Dim blError As Boolean = False
         Dim blSwEn As Boolean = False
-        Dim blSwLimSave As Boolean = Nothing
-        Dim blSwLimRun As Boolean = Nothing
-        Dim blHwLimSave As Boolean = Nothing
-        Dim blHwLimRun As Boolean = Nothing
+        Dim blSwLimLeft As Boolean = Nothing
+        Dim blSwLimRight As Boolean = Nothing
+        Dim blHwLimLeft As Boolean = Nothing
+        Dim blHwLimRight As Boolean = Nothing
 
         MPI_GetComSuccess(ComState)
 
@@ -197,8 +195,8 @@ Public Class MainForm
             MPI_IsSwLimitEn(g_pRobotJ1, blSwEn)
             ' The first returned flag drives the LL label and the second drives the RL label.
             ' MPI_IsHwLimit below follows the same order.
-            MPI_IsSwLimit(g_pRobotJ1, blSwLimSave, blSwLimRun)
-            MPI_IsHwLimit(g_pRobotJ1, blHwLimSave, blHwLimRun)
+            MPI_IsSwLimit(g_pRobotJ1, blSwLimLeft, blSwLimRight)
+            MPI_IsHwLimit(g_pRobotJ1, blHwLimLeft, blHwLimRight)
         ElseIf ComState = ENUM_CONNECT_STATE.eCS_CONNECT And RadioButton_Y.Checked = True Then
             MPI_IsReady(g_pRobotJ2, blReady)
             MPI_IsHomed(g_pRobotJ2, blHomed)
@@ -206,8 +204,8 @@ Public Class MainForm
             MPI_IsMoving(g_pRobotJ2, blMoving)
             MPI_IsError(g_pRobotJ2, blError)
             MPI_IsSwLimitEn(g_pRobotJ2, blSwEn)
-            MPI_IsSwLimit(g_pRobotJ2, blSwLimSave, blSwLimRun)
-            MPI_IsHwLimit(g_pRobotJ2, blHwLimSave, blHwLimRun)
+            MPI_IsSwLimit(g_pRobotJ2, blSwLimLeft, blSwLimRight)
+            MPI_IsHwLimit(g_pRobotJ2, blHwLimLeft, blHwLimRight)
         End If
 
         UpdateLabel(Label_Ready, blReady)
@@ -216,10 +214,10 @@ Public Class MainForm
         UpdateLabel(Label_Moving, blMoving)
         UpdateLabel(Label_Error, blError)
         UpdateLabel(Label_SW_Limit_En, blSwEn)
-        UpdateLabel(Label_SwLL, blSwLimSave)
-        UpdateLabel(Label_SwRL, blSwLimRun)
-        UpdateLabel(Label_HwLL, blHwLimSave)
-        UpdateLabel(Label_HwRL, blHwLimRun)
+        UpdateLabel(Label_SwLL, blSwLimLeft)
+        UpdateLabel(Label_SwRL, blSwLimRight)
+        UpdateLabel(Label_HwLL, blHwLimLeft)
+        UpdateLabel(Label_HwRL, blHwLimRight)
 
         ' Runs on every tick, so the Enable/Disable and SW limit buttons follow drive state
         ' changes made outside this form.
@@ -475,13 +473,13 @@ Public Class MainForm
     ''' reads.
     ''' </summary>
     Private Sub Button_TestSlave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_TestSlave.Click
-        Dim MDP_VERSION_VB As Double
-        Dim iVar2 As String
+        Dim MdpVersion As Double
+        Dim VarName As String
         Dim strInfo As String = Nothing
         Dim iSlaveAmount As Integer = 0
         Dim iSlaveID As Integer = 0
 
-        MDP_VERSION_VB = 0.0
+        MdpVersion = 0.0
 
         MPI_GetSlaveAmount(iSlaveAmount)
         strInfo = "Amount of slave is " & String.Format("{0}", iSlaveAmount)
@@ -495,13 +493,13 @@ Public Class MainForm
         strInfo = "Slave ID is " & String.Format("{0}", iSlaveID)
         MessageWin(strInfo, g_pRobotJ2)
 
-        iVar2 = "ver_mdp"
+        VarName = "ver_mdp"
 
-        MPI_GetVar(g_pRobotJ1, iVar2, MDP_VERSION_VB)
-        strInfo = "Drive MDP is " & String.Format("{0:0.000}", MDP_VERSION_VB)
+        MPI_GetVar(g_pRobotJ1, VarName, MdpVersion)
+        strInfo = "Drive MDP is " & String.Format("{0:0.000}", MdpVersion)
         MessageWin(strInfo, g_pRobotJ1)
-        MPI_GetVar(g_pRobotJ2, iVar2, MDP_VERSION_VB)
-        strInfo = "Drive MDP is " & String.Format("{0:0.000}", MDP_VERSION_VB)
+        MPI_GetVar(g_pRobotJ2, VarName, MdpVersion)
+        strInfo = "Drive MDP is " & String.Format("{0:0.000}", MdpVersion)
         MessageWin(strInfo, g_pRobotJ2)
     End Sub
 
@@ -928,7 +926,7 @@ Public Class MainForm
     ''' The axis inputs are editable only while their axis is enabled; they start disabled in the
     ''' designer.
     ''' </summary>
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBEnableX.CheckedChanged
+    Private Sub CBEnableX_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBEnableX.CheckedChanged
         If CBEnableX.Checked = True Then
             CoBTypeX.Enabled = True
             TBNameX.Enabled = True
