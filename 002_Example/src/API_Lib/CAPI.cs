@@ -2,8 +2,6 @@ using System;
 using System.Text;
 using System.Runtime.InteropServices;
 
-using System.Resources;
-
 namespace API_Lib
 {
 	/// <summary>
@@ -167,7 +165,7 @@ namespace API_Lib
         [DllImport(AxisSystem, CharSet = CharSet.Auto)]
         public static extern int MPI_GetDec(UIntPtr pAxis, ref double pdDec);
         [DllImport(AxisSystem, CharSet = CharSet.Auto)]
-        public static extern int MPI_GetDecKill(UIntPtr pdDecKill, ref double pdPos);
+        public static extern int MPI_GetDecKill(UIntPtr pAxis, ref double pdDecKill);
         [DllImport(AxisSystem, CharSet = CharSet.Auto)]
         public static extern int MPI_GetSmoothTime(UIntPtr pAxis, ref int pnSmoothTime);
         [DllImport(AxisSystem, CharSet = CharSet.Auto)]
@@ -185,7 +183,7 @@ namespace API_Lib
         [DllImport(AxisSystem, CharSet = CharSet.Auto)]
         public static extern int MPI_SetInPosWidth(UIntPtr pAxis, double dInPosWidth);
         [DllImport(AxisSystem, CharSet = CharSet.Auto)]
-        public static extern int MPI_SetSwLimitPosLib(UIntPtr pAxis, double dPosLimitPos, double dNegLimitPos);
+        public static extern int MPI_SetSwLimitPos(UIntPtr pAxis, double dPosLimitPos, double dNegLimitPos);
         [DllImport(AxisSystem, CharSet = CharSet.Auto)]
         public static extern int MPI_ServoOn(UIntPtr pAxis);
         [DllImport(AxisSystem, CharSet = CharSet.Auto)]
@@ -195,9 +193,9 @@ namespace API_Lib
         /// default here takes effect only once callers are rebuilt.
         /// </summary>
         [DllImport(AxisSystem, CharSet = CharSet.Auto)]
-        public static extern int MPI_MoveAbsolute(UIntPtr pAxis, double dpos, double dVel = 0, double dAcc = 0, double dDec = 0);
+        public static extern int MPI_MoveAbsolute(UIntPtr pAxis, double dPos, double dVel = 0, double dAcc = 0, double dDec = 0);
         [DllImport(AxisSystem, CharSet = CharSet.Auto)]
-        public static extern int MPI_MoveRelative(UIntPtr pAxis, double dpos, double dVel = 0, double dAcc = 0, double dDec = 0);
+        public static extern int MPI_MoveRelative(UIntPtr pAxis, double dPos, double dVel = 0, double dAcc = 0, double dDec = 0);
         [DllImport(AxisSystem, CharSet = CharSet.Auto)]
         public static extern int MPI_JogPositive(UIntPtr pAxis, double dVel);
         [DllImport(AxisSystem, CharSet = CharSet.Auto)]
@@ -215,7 +213,7 @@ namespace API_Lib
         [DllImport(AxisSystem, CharSet = CharSet.Auto)]
         public static extern int MPI_EnableSwLimit(UIntPtr pAxis);
         [DllImport(AxisSystem, CharSet = CharSet.Auto)]
-        public static extern int MPI_DisableSwLmiit(UIntPtr pAxis);
+        public static extern int MPI_DisableSwLimit(UIntPtr pAxis);
         [DllImport(AxisSystem, CharSet = CharSet.Auto)]
         public static extern int MPI_GetErrorData(UIntPtr pAxis, ref int pnErrorData);
         /// <summary>
@@ -280,22 +278,22 @@ namespace API_Lib
         /// outside the ANSI code page may be altered in conversion.
         /// </summary>
         [DllImport(AxisSystem)]
-        public static extern int MPI_SetVar(UIntPtr pcom, string pszVarName, double dValue);
+        public static extern int MPI_SetVar(UIntPtr pAxis, string pszVarName, double dValue);
         [DllImport(AxisSystem)]
-        public static extern int MPI_SetState(UIntPtr pcom, string pszVarName, bool blStatus);
+        public static extern int MPI_SetState(UIntPtr pAxis, string pszStateName, bool blStatus);
         [DllImport(AxisSystem)]
-        public static extern int MPI_GetVar(UIntPtr pcom, string pszVarName, ref double pdValue);
+        public static extern int MPI_GetVar(UIntPtr pAxis, string pszVarName, ref double pdValue);
         [DllImport(AxisSystem)]
-        public static extern int MPI_GetState(UIntPtr pcom, string pszVarName, ref bool pblStatus);
+        public static extern int MPI_GetState(UIntPtr pAxis, string pszStateName, ref bool pblStatus);
         [DllImport(AxisSystem)]
-        public static extern int MPI_RunFuncPDL(UIntPtr pcom, string pszPDLName);
+        public static extern int MPI_RunFuncPDL(UIntPtr pAxis, string pszPDLName);
         [DllImport(AxisSystem)]
-        public static extern int MPI_IsTaskRunning(UIntPtr pcom , int nTaskID, ref bool plRunning);
+        public static extern int MPI_IsTaskRunning(UIntPtr pAxis, int nTaskID, ref bool plRunning);
         /// <summary>
         /// When the last argument is left out, the call sends eETT_KILL, which is 0.
         /// </summary>
         [DllImport(AxisSystem)]
-        public static extern int MPI_KillTask(UIntPtr pcom , int nTaskID, ENUM_EXECTASK_TYPE enumExecTaskType = ENUM_EXECTASK_TYPE.eETT_KILL);
+        public static extern int MPI_KillTask(UIntPtr pAxis, int nTaskID, ENUM_EXECTASK_TYPE enumExecTaskType = ENUM_EXECTASK_TYPE.eETT_KILL);
 
         /// <summary>
         /// Numbering starts at zero while the names start at 01, so a member's value is its number
