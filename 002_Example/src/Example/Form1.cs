@@ -145,22 +145,19 @@ namespace Example
             DriveType[4] = "E1";
             XDriveType.Items.AddRange(DriveType);
             YDriveType.Items.AddRange(DriveType);
-            string temps, tempst;
             // A saved name that matches no entry leaves SelectedIndex at -1. Setting SelectedIndex
             // raises SelectedIndexChanged, which is what fills XDriveTypeSelected and
             // YDriveTypeSelected.
             for (int i = 0; i < 5; i++)
             {
-                temps = Properties.Settings.Default.XDriveType;
-                if (DriveType[i] == temps)
+                if (DriveType[i] == Properties.Settings.Default.XDriveType)
                 {
                     XDriveType.SelectedIndex = i;
                 }
             }
             for (int i = 0; i < 5; i++)
             {
-                tempst = Properties.Settings.Default.YDriveType;
-                if (DriveType[i] == tempst)
+                if (DriveType[i] == Properties.Settings.Default.YDriveType)
                 {
                     YDriveType.SelectedIndex = i;
                 }
@@ -200,16 +197,14 @@ namespace Example
             YRotType.Items.AddRange(RotaryType);
             for (int i = 0; i < 2; i++)
             {
-                temps = Properties.Settings.Default.XRotaryType;
-                if (string.Compare(RotaryType[i], temps) == 0)
+                if (string.Compare(RotaryType[i], Properties.Settings.Default.XRotaryType) == 0)
                 {
                     XRotType.SelectedIndex = i;
                 }
             }
             for (int i = 0; i < 2; i++)
             {
-                tempst = Properties.Settings.Default.YRotaryType;
-                if (string.Compare(RotaryType[i], tempst) == 0)
+                if (string.Compare(RotaryType[i], Properties.Settings.Default.YRotaryType) == 0)
                 {
                     YRotType.SelectedIndex = i;
                 }
@@ -249,8 +244,8 @@ namespace Example
             Double.TryParse(YP2Pos.Text, out dYPosition2);
             Double.TryParse(XRelative.Text, out dXRelative);
             Double.TryParse(YRelative.Text, out dYRelative);
-            double.TryParse(XJog.Text, out dXJog);
-            double.TryParse(YJog.Text, out dYJog);
+            Double.TryParse(XJog.Text, out dXJog);
+            Double.TryParse(YJog.Text, out dYJog);
         }
 
         /// <summary>
@@ -485,8 +480,8 @@ namespace Example
 
             // Zero means no axis. An axis whose name box is empty keeps this value for the rest of
             // the sequence.
-            g_Xaxis = (UIntPtr)0;
-            g_Yaxis = (UIntPtr)0;
+            g_Xaxis = UIntPtr.Zero;
+            g_Yaxis = UIntPtr.Zero;
 
             if (XAxisNameValid)
             {
@@ -502,19 +497,19 @@ namespace Example
             ComStatus.Text = "Connecting...";
             // Forces a repaint so "Connecting..." is visible before the connect call runs.
             this.Update();
-            Int32 temp;
+            Int32 nErrorCode;
 
             // The checkbox is labelled "Select interface"; its state is passed unchanged as the
             // connect call's flag.
             if (FirstSetting.Checked)
-                temp = API_Lib.CAPI.MPI_ConnectMegaulink(true);
+                nErrorCode = API_Lib.CAPI.MPI_ConnectMegaulink(true);
             else
-                temp = API_Lib.CAPI.MPI_ConnectMegaulink(false);
+                nErrorCode = API_Lib.CAPI.MPI_ConnectMegaulink(false);
 
             // Zero is success; any other value is an error code shown to the user.
-            if (temp == 0)
+            if (nErrorCode == API_Lib.CAPI.ERR_NO_ERROR)
             {
-                ComStatus.Text = ("Connected");
+                ComStatus.Text = "Connected";
                 ComStatus.ForeColor = Color.Red;
                 message.AppendText("Connect success.\n");
 
@@ -531,10 +526,10 @@ namespace Example
             }
             else
             {
-                ComStatus.Text = ("Fail");
+                ComStatus.Text = "Fail";
                 ComStatus.ForeColor = Color.Red;
                 message.AppendText("Communication fail\n");
-                message.AppendText(string.Format("Error code: {0}\nPlease refer to the error code table.\n", temp));
+                message.AppendText(string.Format("Error code: {0}\nPlease refer to the error code table.\n", nErrorCode));
                 Connect.Text = "Connect";
                 bConnect_flag = false;
                 XAxisName.Enabled = true;
@@ -638,8 +633,8 @@ namespace Example
             API_Lib.CAPI.MPI_DestroyAxis(g_Yaxis);
 
             // Reset to zero so the handles no longer refer to destroyed axes.
-            g_Xaxis = (UIntPtr)0;
-            g_Yaxis = (UIntPtr)0;
+            g_Xaxis = UIntPtr.Zero;
+            g_Yaxis = UIntPtr.Zero;
             g_Monitor.Stop();
             ComStatus.ForeColor = Color.Black;
             ComStatus.Text = "Not connected";
@@ -1099,22 +1094,22 @@ namespace Example
             // to two decimals.
             API_Lib.CAPI.MPI_GetFeedbackPos(g_Xaxis, ref dXFeedbackPos);
             API_Lib.CAPI.MPI_GetFeedbackPos(g_Yaxis, ref dYFeedbackPos);
-            double tempX, tempY, percent;
+            double dXDistance, dYDistance, percent;
             if (p1)
             {
-                tempX = Math.Abs(dXFeedbackPos - dXPosition1);
-                tempY = Math.Abs(dYFeedbackPos - dYPosition1);
+                dXDistance = Math.Abs(dXFeedbackPos - dXPosition1);
+                dYDistance = Math.Abs(dYFeedbackPos - dYPosition1);
                 // percent is the shorter distance over the longer, so it lies between 0 and 1. For
                 // example, if X travels 100 and Y travels 40, percent is 0.4, and Y runs at 0.4 ×
                 // velocity with 0.4 × acc and dec. Scaling speed and ramp rates by the same factor
                 // keeps each ramp's duration (velocity / acceleration) the same, so both profiles
                 // take the same time. Equal distances give 1, and so do two zero distances.
-                if (tempX > tempY)
-                    percent = (tempY / tempX);
-                else percent = tempY > 0 ? (tempX / tempY) : 1;
+                if (dXDistance > dYDistance)
+                    percent = dYDistance / dXDistance;
+                else percent = dYDistance > 0 ? (dXDistance / dYDistance) : 1;
                 // Same comparison as above. On a tie the else branch runs: X gets the values times
                 // 1 and Y the unscaled ones.
-                if (tempX > tempY)
+                if (dXDistance > dYDistance)
                 {
                     // Both commands are issued back to back with no wait between them, so the axes
                     // start within one call of each other.
@@ -1130,12 +1125,12 @@ namespace Example
             else
             {
                 // Same computation as the P1 branch, against the P2 targets.
-                tempX = Math.Abs(dXFeedbackPos - dXPosition2);
-                tempY = Math.Abs(dYFeedbackPos - dYPosition2);
-                if (tempX > tempY)
-                    percent = (tempY / tempX);
-                else percent = tempY > 0 ? (tempX / tempY) : 1;
-                if (tempX > tempY)
+                dXDistance = Math.Abs(dXFeedbackPos - dXPosition2);
+                dYDistance = Math.Abs(dYFeedbackPos - dYPosition2);
+                if (dXDistance > dYDistance)
+                    percent = dYDistance / dXDistance;
+                else percent = dYDistance > 0 ? (dXDistance / dYDistance) : 1;
+                if (dXDistance > dYDistance)
                 {
 
                     API_Lib.CAPI.MPI_MoveAbsolute(g_Xaxis, dXPosition2, dXMaxVel, dXAcc, dXDec);
@@ -1199,7 +1194,7 @@ namespace Example
         private void XServoOn_Click(object sender, EventArgs e)
         {
             Int32 nErrorCode = API_Lib.CAPI.MPI_ServoOn(g_Xaxis);
-            if (nErrorCode != 0)
+            if (nErrorCode != API_Lib.CAPI.ERR_NO_ERROR)
             {
                 message.AppendText(string.Format("Error code: {0}\nPlease refer to the error code table.\n", nErrorCode));
             }
@@ -1213,7 +1208,7 @@ namespace Example
         private void YServoOn_Click(object sender, EventArgs e)
         {
             Int32 nErrorCode = API_Lib.CAPI.MPI_ServoOn(g_Yaxis);
-            if (nErrorCode != 0)
+            if (nErrorCode != API_Lib.CAPI.ERR_NO_ERROR)
             {
                 message.AppendText(string.Format("Error code: {0}\nPlease refer to the error code table.\n", nErrorCode));
             }
