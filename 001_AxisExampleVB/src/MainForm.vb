@@ -123,6 +123,20 @@ Public Class MainForm
     End Sub
 
     ''' <summary>
+    ''' Sets every unit label to degrees for a rotary axis, or to millimetres otherwise.
+    ''' </summary>
+    Private Sub UpdateUnitLabels(ByVal blRotary As Boolean)
+        Label_FeedbackPos_Unit.Text = If(blRotary, UNIT_POS_DEG, UNIT_POS_MM)
+        Label_FeedbackVel_Unit.Text = If(blRotary, UNIT_VEL_DEG, UNIT_VEL_MM)
+        Label_Move_Unit.Text = If(blRotary, UNIT_POS_DEG, UNIT_POS_MM)
+        Label_SetVel_Unit.Text = If(blRotary, UNIT_VEL_DEG, UNIT_VEL_MM)
+        Label_SetAcc_Unit.Text = If(blRotary, UNIT_ACC_DEG, UNIT_ACC_MM)
+        Label_SetDec_Unit.Text = If(blRotary, UNIT_ACC_DEG, UNIT_ACC_MM)
+        Label_SetDecKill_Unit.Text = If(blRotary, UNIT_ACC_DEG, UNIT_ACC_MM)
+        Label_SetInPosWidth_Unit.Text = If(blRotary, UNIT_POS_DEG, UNIT_POS_MM)
+    End Sub
+
+    ''' <summary>
     ''' Accepts digits, control keys such as Backspace, '.' and '-' at any position, so text like
     ''' "1-.2" can be entered. Val later reads only the leading number, which gives 1 here, and an
     ''' empty or "-" box reads as 0.
@@ -322,15 +336,9 @@ Public Class MainForm
     ''' </summary>
     Private Sub RadioButton_X_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton_X.CheckedChanged
         If RadioButton_X.Checked = True Then
-            ' The labels take their units from g_RLX, as the log messages do.
-            Label_FeedbackPos_Unit.Text = If(g_RLX = ENUM_UNIT_TYPE.eUT_LINEAR, UNIT_POS_MM, UNIT_POS_DEG)
-            Label_FeedbackVel_Unit.Text = If(g_RLX = ENUM_UNIT_TYPE.eUT_LINEAR, UNIT_VEL_MM, UNIT_VEL_DEG)
-            Label_Move_Unit.Text = If(g_RLX = ENUM_UNIT_TYPE.eUT_LINEAR, UNIT_POS_MM, UNIT_POS_DEG)
-            Label_SetVel_Unit.Text = If(g_RLX = ENUM_UNIT_TYPE.eUT_LINEAR, UNIT_VEL_MM, UNIT_VEL_DEG)
-            Label_SetAcc_Unit.Text = If(g_RLX = ENUM_UNIT_TYPE.eUT_LINEAR, UNIT_ACC_MM, UNIT_ACC_DEG)
-            Label_SetDec_Unit.Text = If(g_RLX = ENUM_UNIT_TYPE.eUT_LINEAR, UNIT_ACC_MM, UNIT_ACC_DEG)
-            Label_SetDecKill_Unit.Text = If(g_RLX = ENUM_UNIT_TYPE.eUT_LINEAR, UNIT_ACC_MM, UNIT_ACC_DEG)
-            Label_SetInPosWidth_Unit.Text = If(g_RLX = ENUM_UNIT_TYPE.eUT_LINEAR, UNIT_POS_MM, UNIT_POS_DEG)
+            ' The labels take their units from g_RLX, as the log messages do. A unit other than
+            ' linear shows degrees.
+            UpdateUnitLabels(g_RLX <> ENUM_UNIT_TYPE.eUT_LINEAR)
 
             UpdateButton()
             ' Refills the parameter boxes from the newly selected axis, reusing the radio button's
@@ -343,14 +351,7 @@ Public Class MainForm
 
     Private Sub RadioButton_Y_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton_Y.CheckedChanged
         If RadioButton_Y.Checked = True Then
-            Label_FeedbackPos_Unit.Text = If(g_RLY = ENUM_UNIT_TYPE.eUT_ROTARY, UNIT_POS_DEG, UNIT_POS_MM)
-            Label_FeedbackVel_Unit.Text = If(g_RLY = ENUM_UNIT_TYPE.eUT_ROTARY, UNIT_VEL_DEG, UNIT_VEL_MM)
-            Label_Move_Unit.Text = If(g_RLY = ENUM_UNIT_TYPE.eUT_ROTARY, UNIT_POS_DEG, UNIT_POS_MM)
-            Label_SetVel_Unit.Text = If(g_RLY = ENUM_UNIT_TYPE.eUT_ROTARY, UNIT_VEL_DEG, UNIT_VEL_MM)
-            Label_SetAcc_Unit.Text = If(g_RLY = ENUM_UNIT_TYPE.eUT_ROTARY, UNIT_ACC_DEG, UNIT_ACC_MM)
-            Label_SetDec_Unit.Text = If(g_RLY = ENUM_UNIT_TYPE.eUT_ROTARY, UNIT_ACC_DEG, UNIT_ACC_MM)
-            Label_SetDecKill_Unit.Text = If(g_RLY = ENUM_UNIT_TYPE.eUT_ROTARY, UNIT_ACC_DEG, UNIT_ACC_MM)
-            Label_SetInPosWidth_Unit.Text = If(g_RLY = ENUM_UNIT_TYPE.eUT_ROTARY, UNIT_POS_DEG, UNIT_POS_MM)
+            UpdateUnitLabels(g_RLY = ENUM_UNIT_TYPE.eUT_ROTARY)
 
             UpdateButton()
             Button_UpdateParameter_Click(sender, e)
